@@ -25,8 +25,17 @@ Public Class Form1
     End Sub
 
     Private Sub cmdGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGo.Click
-        ' Unlike the arrow buttons, the typed page number goes to the control without being
-        ' clamped to the page range.
+        Dim tmp As Integer
+        ' Like the arrow buttons, the typed page number is clamped to the page range; text that is
+        ' not a number counts as 0 and so goes to page 1.
+        tmp = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
+        If Val(txtPageNo.Text) < 1 Then
+            txtPageNo.Text = 1
+        ElseIf Val(txtPageNo.Text) > tmp Then
+            txtPageNo.Text = tmp
+        Else
+            txtPageNo.Text = CInt(Val(txtPageNo.Text))
+        End If
         TiffViewer1.LoadTiffPage(Application.StartupPath & "\Multipage.tiff", CInt(txtPageNo.Text))
     End Sub
 
@@ -36,10 +45,10 @@ Public Class Form1
     End Sub
 
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
-        ' Text that is not a number makes CDbl throw. Any value at or below 1, such as 0 or -3, is
+        ' Text that is not a number counts as 0. Any value at or below 1, such as 0 or -3, is
         ' reset to 1, while "3" becomes 2.
-        If CDbl(txtPageNo.Text) > 1 Then
-            txtPageNo.Text = CDbl(txtPageNo.Text) - 1
+        If Val(txtPageNo.Text) > 1 Then
+            txtPageNo.Text = Val(txtPageNo.Text) - 1
         Else
             txtPageNo.Text = 1
         End If
@@ -51,8 +60,8 @@ Public Class Form1
         ' The page count is read from the file on every click instead of from lblTotalPage, so the
         ' upper clamp always follows the file as it is now.
         tmp = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
-        If CDbl(txtPageNo.Text) < tmp Then
-            txtPageNo.Text = CDbl(txtPageNo.Text) + 1
+        If Val(txtPageNo.Text) < tmp Then
+            txtPageNo.Text = Val(txtPageNo.Text) + 1
         Else
             txtPageNo.Text = tmp
         End If

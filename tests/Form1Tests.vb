@@ -59,6 +59,16 @@ Public Class Form1Tests
         AssertPage(2)
     End Sub
 
+    <Theory>
+    <InlineData("9", 3)>
+    <InlineData("0", 1)>
+    <InlineData("abc", 1)>
+    Public Sub GoKeepsTheTypedPageInTheFile(ByVal typed As String, ByVal page As Integer)
+        Control(Of TextBox)("txtPageNo").Text = typed
+        Click("cmdGo")
+        AssertPage(page)
+    End Sub
+
     <Fact>
     Public Sub ArrowsPageThroughTheFile()
         Click("cmdNext")
@@ -79,6 +89,12 @@ Public Class Form1Tests
         Click("cmdBottom")
         Click("cmdNext")
         AssertPage(3)
+        Control(Of TextBox)("txtPageNo").Text = "abc"
+        Click("cmdPrev")
+        AssertPage(1)
+        Control(Of TextBox)("txtPageNo").Text = "abc"
+        Click("cmdNext")
+        AssertPage(1)
     End Sub
 
     <Theory>
