@@ -69,9 +69,7 @@ Public Class Form1
     End Sub
 
     Private Sub cmdBottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBottom.Click
-        Dim tmp As Integer
-        tmp = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
-        txtPageNo.Text = tmp
+        txtPageNo.Text = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
         TiffViewer1.LoadTiffPage(Application.StartupPath & "\Multipage.tiff", CInt(txtPageNo.Text))
     End Sub
 
