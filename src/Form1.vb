@@ -25,14 +25,14 @@ Public Class Form1
     End Sub
 
     Private Sub cmdGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGo.Click
-        Dim tmp As Integer
+        Dim pageCount As Integer
         ' Like the arrow buttons, the typed page number is clamped to the page range; text that is
         ' not a number counts as 0 and so goes to page 1.
-        tmp = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
+        pageCount = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
         If Val(txtPageNo.Text) < 1 Then
             txtPageNo.Text = 1
-        ElseIf Val(txtPageNo.Text) > tmp Then
-            txtPageNo.Text = tmp
+        ElseIf Val(txtPageNo.Text) > pageCount Then
+            txtPageNo.Text = pageCount
         Else
             txtPageNo.Text = CInt(Val(txtPageNo.Text))
         End If
@@ -56,14 +56,14 @@ Public Class Form1
     End Sub
 
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
-        Dim tmp As Integer
+        Dim pageCount As Integer
         ' The page count is read from the file on every click instead of from lblTotalPage, so the
         ' upper clamp always follows the file as it is now.
-        tmp = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
-        If Val(txtPageNo.Text) < tmp Then
+        pageCount = TiffViewer1.GetTiffPageCount(Application.StartupPath & "\Multipage.tiff")
+        If Val(txtPageNo.Text) < pageCount Then
             txtPageNo.Text = Val(txtPageNo.Text) + 1
         Else
-            txtPageNo.Text = tmp
+            txtPageNo.Text = pageCount
         End If
         TiffViewer1.LoadTiffPage(Application.StartupPath & "\Multipage.tiff", CInt(txtPageNo.Text))
     End Sub
